@@ -45,6 +45,21 @@ Public Class Form1
     Declare Auto Function SendMessage Lib "User32" _
        (ByVal HWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As Long
 
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        prodName = Me.Text
+        remFDL = New StringCollection
+        propXY = Screen.PrimaryScreen.Bounds
+        thumbSize = New Size(160, 120)
+        ImageList1.ImageSize = thumbSize
+        Key.setDate()
+        daysRemain = Key.getDate()
+        fullFunction = Key.CheckKey() Or daysRemain > 0
+        mNextClipBoardViewerHWnd = SetClipboardViewer(Me.Handle)
+        setBorderStyle()
+        Me.TableLayoutPanel1.RowStyles(2).Height = My.Settings.thumbRowHeight
+        RemindWait.Start()
+        If My.Settings.ShowSplash Or Not My.Settings.EULAokay Then Help.Visible = True
+    End Sub
     Friend Sub setBorderStyle()
         If My.Settings.showBorder Then
             'normal window
@@ -356,7 +371,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'do shutdown tests
         If hasImage And fullFunction Then
             Dim response As Integer
@@ -639,7 +654,7 @@ Public Class Form1
             End If
         End If
     End Sub
-    Private Sub Form1_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Form1_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyData
             Case Keys.Escape
                 slideShowTime.Stop()
