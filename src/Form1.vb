@@ -239,9 +239,9 @@ Public Class Form1
         Dim pValue As Integer = 0
         For imageDetail = 0 To dropList.Count - 1
             If ext.IsMatch(Path.GetExtension(dropList.Item(imageDetail)).ToLower) Then
-                ' Only the last list entry passes True, so the strip is rebuilt and a picture
-                ' shown once rather than once per file.
-                If imageDetail = dropList.Count - 1 Then
+                ' Only the last picture in the list passes True, so the strip is rebuilt and a
+                ' picture shown once rather than once per file.
+                If Not dropList.Cast(Of String).Skip(imageDetail + 1).Any(Function(f) ext.IsMatch(Path.GetExtension(f).ToLower)) Then
                     displaySaveImage(Image.FromFile(dropList.Item(imageDetail)), True)
                 Else
                     displaySaveImage(Image.FromFile(dropList.Item(imageDetail)), False)

@@ -548,9 +548,9 @@ Partial Class Help
         '
         Me.Label23.BackColor = System.Drawing.Color.Thistle
         Me.Label23.Font = New System.Drawing.Font("Microsoft Sans Serif", 72.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label23.Location = New System.Drawing.Point(168, 173)
+        Me.Label23.Location = New System.Drawing.Point(168, 162)
         Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(162, 100)
+        Me.Label23.Size = New System.Drawing.Size(162, 115)
         Me.Label23.TabIndex = 207
         Me.Label23.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
