@@ -47,7 +47,7 @@ Public Class AppTests
         Run(Sub()
                 FirstStart()
                 Forms.Help.Button2.PerformClick()
-                Assert.True(Main.IsDisposed Or Not Main.Visible)
+                Assert.False(Main.Visible)
                 Assert.False(Settings.EULAokay)
             End Sub)
     End Sub

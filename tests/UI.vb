@@ -120,8 +120,13 @@ Friend Module UI
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray
             If TypeOf open Is Form1 Then Field(open, "hasImage") = False
             open.Close()
-            open.Dispose()
         Next
+        Forms.Form1 = Nothing
+        Forms.Help = Nothing
+        Forms.Options = Nothing
+        Forms.progress = Nothing
+        Forms.SaveOptions = Nothing
+        Forms.SlideshowPref = Nothing
         Main.Show()
         Application.DoEvents()
     End Sub
