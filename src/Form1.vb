@@ -44,6 +44,16 @@ Public Class Form1
     Declare Auto Function ChangeClipboardChain Lib "user32" (ByVal HWnd As IntPtr, ByVal HWndNext As IntPtr) As Boolean
     Declare Auto Function SendMessage Lib "User32" _
        (ByVal HWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As Long
+    Declare Auto Function SetWindowPos Lib "user32" (ByVal HWnd As IntPtr, ByVal HWndInsertAfter As IntPtr, _
+       ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal Flags As Integer) As Boolean
+
+    ''' <summary>
+    ''' Lowers the window below all others where it stands (HWND_BOTTOM with SWP_NOSIZE, SWP_NOMOVE
+    ''' and SWP_NOACTIVATE), as Windows' SendToBack does; Mono's leaves a top-level window in front.
+    ''' </summary>
+    Private Shadows Sub SendToBack()
+        SetWindowPos(Me.Handle, New IntPtr(1), 0, 0, 0, 0, &H13)
+    End Sub
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         prodName = Me.Text
@@ -619,6 +629,9 @@ Public Class Form1
         If Not (SlideshowPref.ShowDialog = Windows.Forms.DialogResult.OK) Then
             Exit Sub
         End If
+        ' Takes the keyboard back from the closed dialog, which Mono does not do by itself, so the
+        ' arrow keys and Esc reach Form1_KeyUp.
+        Me.Focus()
         If Not My.Settings.ssThumbnails Then
             Me.TableLayoutPanel1.RowStyles(2).Height = 0
         End If

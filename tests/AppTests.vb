@@ -100,15 +100,17 @@ Public Class AppTests
     End Sub
 
     <Fact>
-    Public Sub MoveToBackAndDoubleClickLeaveFullScreen()
+    Public Sub MoveToBackAndDoubleClickSendTheWindowBehindTheOthers()
         Run(Sub()
                 FirstStart()
-                Main.WindowState = FormWindowState.Maximized
-                Main._movetoback.PerformClick()
-                Assert.Equal(FormWindowState.Normal, Main.WindowState)
-                Main.WindowState = FormWindowState.Maximized
-                Calls(Main.PictureBox1, "OnDoubleClick", EventArgs.Empty)
-                Assert.Equal(FormWindowState.Normal, Main.WindowState)
+                For Each moveBack As Action In {AddressOf Main._movetoback.PerformClick, Sub() Calls(Main.PictureBox1, "OnDoubleClick", EventArgs.Empty)}
+                    Main.WindowState = FormWindowState.Maximized
+                    Main.BringToFront()
+                    WaitFor(Function() Stacking(Main) > Stacking(Forms.Help))
+                    moveBack()
+                    Assert.Equal(FormWindowState.Normal, Main.WindowState)
+                    WaitFor(Function() Stacking(Main) < Stacking(Forms.Help), 2)
+                Next
             End Sub)
     End Sub
 End Class

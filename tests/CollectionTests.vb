@@ -95,6 +95,7 @@ Public Class CollectionTests
                            preferences.OK_Button.PerformClick()
                        End Sub)
                 Main._slideshow.PerformClick()
+                Assert.True(Main.ContainsFocus)
                 Assert.Equal(0, Main.TableLayoutPanel1.RowStyles(2).Height)
                 Assert.Equal(1000, Main.slideShowTime.Interval)
                 WaitFor(Function() Field(Main, "curThumb") = shown(0))
@@ -145,6 +146,17 @@ Public Class CollectionTests
                 SaveAll(gaps, Sub() Menu(0, Main._save_all), Sub(dialog) CType(dialog, SaveOptions).Add_.PerformClick())
                 Assert.Equal({"001.jpg", "002.jpg", "003.jpg", "004.jpg"}, Saved(gaps))
                 Assert.Equal("kept", File.ReadAllText(Path.Combine(gaps, "003.jpg")))
+
+                Dim missing As String = Path.Combine(Home, "save-missing")
+                Main.FolderBrowserDialog1.SelectedPath = missing
+                Dim message As String = Nothing
+                Answer(Says(DialogResult.OK), Sub(dialog)
+                                                  message = dialog.Text
+                                                  dialog.DialogResult = DialogResult.OK
+                                              End Sub)
+                Main._SaveAll.PerformClick()
+                Assert.Equal("The Big Picture", message)
+                Assert.False(Directory.Exists(missing))
 
                 SaveAll(gaps, AddressOf Main._SaveAll.PerformClick, Sub(dialog) CType(dialog, SaveOptions).Cancel_.PerformClick())
                 Assert.Equal("kept", File.ReadAllText(Path.Combine(gaps, "001.jpg")))

@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Reflection
+Imports System.Runtime.InteropServices
 Imports System.Runtime.ExceptionServices
 Imports System.Threading
 Imports The_Big_Picture
@@ -130,6 +131,31 @@ Friend Module UI
         Main.Show()
         Application.DoEvents()
     End Sub
+
+    <DllImport("libX11.so.6")>
+    Private Function XOpenDisplay(ByVal name As IntPtr) As IntPtr
+    End Function
+
+    <DllImport("libX11.so.6")>
+    Private Function XQueryTree(ByVal display As IntPtr, ByVal window As IntPtr, ByRef root As IntPtr, ByRef parent As IntPtr, ByRef children As IntPtr, ByRef count As Integer) As Integer
+    End Function
+
+    Private ReadOnly display As IntPtr = XOpenDisplay(IntPtr.Zero)
+
+    ''' <summary>Where the form's top-level X window stands among the others, 0 the lowest.</summary>
+    Friend Function Stacking(ByVal form As Form) As Integer
+        Dim window As IntPtr = form.Handle, root, parent, children As IntPtr, count As Integer
+        Do
+            XQueryTree(display, window, root, parent, children, count)
+            If parent = root Then Exit Do
+            window = parent
+        Loop
+        XQueryTree(display, root, root, parent, children, count)
+        For position As Integer = 0 To count - 1
+            If Marshal.ReadIntPtr(children, position * IntPtr.Size) = window Then Return position
+        Next
+        Return -1
+    End Function
 
     ''' <summary>Reaches a private member of Form1 that a job runs through.</summary>
     Friend Property Field(ByVal owner As Object, ByVal name As String) As Object

@@ -1,9 +1,10 @@
 /*
- * Stand-in for Windows' user32, which Mono does not have: only the three functions that Form1
- * declares, doing the work of the clipboard viewer chain on X11. SetClipboardViewer puts a
- * window at the head of the chain and watches the X CLIPBOARD selection (XFixes); each change of
- * its owner posts WM_DRAWCLIPBOARD to the head. SendMessage posts a message to a window,
- * nothing for a zero handle. ChangeClipboardChain takes a window out of the chain.
+ * Stand-in for Windows' user32, which Mono does not have: only the functions that Form1
+ * declares, doing their work on X11. SetClipboardViewer puts a window at the head of the
+ * clipboard viewer chain and watches the X CLIPBOARD selection (XFixes); each change of its owner
+ * posts WM_DRAWCLIPBOARD to the head. SendMessage posts a message to a window, nothing for a zero
+ * handle. ChangeClipboardChain takes a window out of the chain. SetWindowPos lowers a window
+ * below the others (HWND_BOTTOM, the only place Form1 asks for).
  * The build makes it as libuser32.so and libUser32.so beside the program.
  */
 #include <X11/Xlib.h>
@@ -13,6 +14,7 @@
 
 #define WM_DRAWCLIPBOARD 0x308
 #define WM_CHANGECBCHAIN 0x30D
+#define HWND_BOTTOM 1
 
 static pthread_mutex_t lock = PTHREAD_MUTEX_INITIALIZER;
 static intptr_t head;
@@ -98,4 +100,28 @@ int ChangeClipboardChain(intptr_t hwnd, intptr_t next)
         post(sending_display(), head, WM_CHANGECBCHAIN, hwnd, next);
     pthread_mutex_unlock(&lock);
     return 1;
+}
+
+int SetWindowPos(intptr_t hwnd, intptr_t insert_after, int x, int y, int cx, int cy, unsigned flags)
+{
+    Window window = (Window)hwnd, root, parent, *children;
+    unsigned count;
+    int lowered = 0;
+    if (insert_after != HWND_BOTTOM)
+        return 0;
+    pthread_mutex_lock(&lock);
+    /* The top-level window (or its frame) is the one that stands among the others. */
+    while (sending_display() && XQueryTree(sender, window, &root, &parent, &children, &count)) {
+        if (children)
+            XFree(children);
+        if (parent == root) {
+            XLowerWindow(sender, window);
+            XFlush(sender);
+            lowered = 1;
+            break;
+        }
+        window = parent;
+    }
+    pthread_mutex_unlock(&lock);
+    return lowered;
 }
