@@ -34,10 +34,15 @@ Public Class Clipboard
         Return imageTarget() IsNot Nothing
     End Function
 
+    ''' <summary>The picture on the clipboard, or Nothing where there is none that can be read.</summary>
     Public Shared Function GetImage() As Image
         Dim target As String = imageTarget()
         If target Is Nothing Then Return Nothing
-        Return Image.FromStream(New MemoryStream(read(target)))
+        Try
+            Return Image.FromStream(New MemoryStream(read(target)))
+        Catch ex As ArgumentException
+            Return Nothing
+        End Try
     End Function
 
     Public Shared Function ContainsFileDropList() As Boolean
