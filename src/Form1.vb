@@ -250,12 +250,17 @@ Public Class Form1
         For imageDetail = 0 To dropList.Count - 1
             If ext.IsMatch(Path.GetExtension(dropList.Item(imageDetail)).ToLower) Then
                 ' Only the last picture in the list passes True, so the strip is rebuilt and a
-                ' picture shown once rather than once per file.
-                If Not dropList.Cast(Of String).Skip(imageDetail + 1).Any(Function(f) ext.IsMatch(Path.GetExtension(f).ToLower)) Then
-                    displaySaveImage(Image.FromFile(dropList.Item(imageDetail)), True)
-                Else
-                    displaySaveImage(Image.FromFile(dropList.Item(imageDetail)), False)
-                End If
+                ' picture shown once rather than once per file. A file that cannot be read gives a
+                ' message, and the files after it still load.
+                Try
+                    If Not dropList.Cast(Of String).Skip(imageDetail + 1).Any(Function(f) ext.IsMatch(Path.GetExtension(f).ToLower)) Then
+                        displaySaveImage(Image.FromFile(dropList.Item(imageDetail)), True)
+                    Else
+                        displaySaveImage(Image.FromFile(dropList.Item(imageDetail)), False)
+                    End If
+                Catch ex As Exception
+                    MsgBox(dropList.Item(imageDetail) + vbCrLf + ex.Message, MsgBoxStyle.Exclamation, prodName)
+                End Try
             End If
             progress.ProgressBar1.Value = pValue
             pValue += 1

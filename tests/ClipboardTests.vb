@@ -33,6 +33,17 @@ Public Class ClipboardTests
         WaitFor(Function() Not Main.RemindWait.Enabled)
     End Sub
 
+    Private Shared message As String
+
+    ''' <summary>Answers the next message box with OK and keeps its title in message.</summary>
+    Private Shared Sub AnswerMessage()
+        message = Nothing
+        Answer(Sub(dialog)
+                   message = dialog.Text
+                   dialog.DialogResult = DialogResult.OK
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub ACopiedPictureIsShownOnceAndAnUnreadableOneGivesAMessage()
         Dim folder As String = Path.Combine(Home, "copy")
@@ -46,11 +57,7 @@ Public Class ClipboardTests
                 Assert.Equal(1, Main.ImageList1.Images.Count)
                 Copy("image/png", Picture(folder, "b.png", Color.Blue, Imaging.ImageFormat.Png))
                 WaitFor(Function() Main.ImageList1.Images.Count = 2)
-                Dim message As String = Nothing
-                Answer(Sub(dialog)
-                           message = dialog.Text
-                           dialog.DialogResult = DialogResult.OK
-                       End Sub)
+                AnswerMessage()
                 IO.File.WriteAllText(Path.Combine(folder, "broken.png"), "not a picture")
                 Copy("image/png", Path.Combine(folder, "broken.png"))
                 WaitFor(Function() message IsNot Nothing)
@@ -81,6 +88,11 @@ Public Class ClipboardTests
                 Picture(pictures, "e.tif", Color.White, Imaging.ImageFormat.Tiff)
                 CopyFiles(pictures)
                 WaitFor(Function() Main.ImageList1.Images.Count = 5)
+                AnswerMessage()
+                IO.File.WriteAllText(Path.Combine(folder, "broken.png"), "not a picture")
+                CopyFiles(Path.Combine(folder, "broken.png"), Picture(folder, "f.png", Color.Black, Imaging.ImageFormat.Png))
+                WaitFor(Function() Main.ImageList1.Images.Count = 6 And Not Forms.progress.Visible)
+                Assert.Equal("The Big Picture", message)
             End Sub)
     End Sub
 End Class
