@@ -39,9 +39,9 @@ Partial Class SaveOptions
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33333!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33333!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 33.33333!))
-        Me.TableLayoutPanel1.Controls.Add(Me.Add_, 0, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.Add_, 1, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.replace_, 0, 0)
-        Me.TableLayoutPanel1.Controls.Add(Me.Cancel_, 1, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.Cancel_, 2, 0)
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(27, 91)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
         Me.TableLayoutPanel1.RowCount = 1
