@@ -438,6 +438,10 @@ Public Class Form1
         slideshow(ImageList1.Images.Keys.IndexOf(curThumb))
     End Sub
     Private Sub createThumbs()
+        ' The old panels are disposed, which frees their window handles; Clear only removes them.
+        For Each old As Control In Me.FlowLayoutPanel1.Controls.Cast(Of Control).ToArray
+            old.Dispose()
+        Next
         Me.FlowLayoutPanel1.Controls.Clear()
         ' Thumbnail height is the strip row less 6, and the width keeps thumbSize's aspect. A 36
         ' row and a 4:3 thumbSize give 40x30 thumbnails inside 42x32 border panels; the 1-pixel
