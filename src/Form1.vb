@@ -279,6 +279,10 @@ Public Class Form1
             Dim ratioIH As Decimal = propXY.Height / img.Height
             Dim newRatio As Decimal = Math.Min(ratioIW, ratioIH)
             Dim bmp As Image = New Bitmap(img, CInt(img.Width * newRatio), CInt(img.Height * newRatio))
+            ' The copied picture is released once scaled, so a copied file is not kept open.
+            img.Dispose()
+            ' GetTempFileName reserves the name with an empty .tmp file, which is deleted with the
+            ' stored .Jpeg copy.
             Dim targetPath As String = Path.GetTempFileName
             targetPath = Path.ChangeExtension(targetPath, ".Jpeg")
             bmp.Save(targetPath, Imaging.ImageFormat.Jpeg)
@@ -317,6 +321,8 @@ Public Class Form1
     ''' thumbnail.
     ''' </summary>
     Friend Sub positionWin(ByVal img As String)
+        ' Releases the picture shown before, which Image.FromFile keeps open.
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = Image.FromFile(img)
         curThumb = img
         highlightThumb()
@@ -400,11 +406,13 @@ Public Class Form1
                 saveAll()
             End If
         End If
-        ' A temp file that cannot be deleted, for instance one still open from Image.FromFile, is
-        ' skipped so the rest are still removed.
+        ' The picture on display is released first, so its temp file can be deleted. A temp file
+        ' that cannot be deleted is skipped so the rest are still removed.
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         For imgNum = 0 To ImageList1.Images.Count - 1
             Try
                 File.Delete(ImageList1.Images.Keys(imgNum))
+                File.Delete(Path.ChangeExtension(ImageList1.Images.Keys(imgNum), ".tmp"))
             Catch
 
             End Try
@@ -564,8 +572,10 @@ Public Class Form1
                 createThumbs()
 
             ElseIf itemClicked = "_delete" And .Count > 0 Then
+                If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
                 Try
                     My.Computer.FileSystem.DeleteFile(.Keys.Item(figPos).ToString)
+                    File.Delete(Path.ChangeExtension(.Keys.Item(figPos), ".tmp"))
                 Catch
                 End Try
                 .RemoveAt(figPos)
