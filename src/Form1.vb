@@ -204,7 +204,7 @@ Public Class Form1
             Dim aryFi As IO.FileInfo() = di.GetFiles()
             Dim fi As IO.FileInfo
             For Each fi In aryFi
-                dropList.Add(fi.FullName.ToString)
+                dropList.Add(fi.FullName)
             Next
         End If
         Dim ext As New Regex("jpg|gif|tif|png|bmp")
@@ -239,7 +239,7 @@ Public Class Form1
             Dim aryFi As IO.FileInfo() = di.GetFiles()
             Dim fi As IO.FileInfo
             For Each fi In aryFi
-                dropList.Add(fi.FullName.ToString)
+                dropList.Add(fi.FullName)
             Next
         End If
         Dim ext As New Regex("jpg|gif|tif|png|bmp")
@@ -289,8 +289,7 @@ Public Class Form1
 
             Dim imgThumb As Image = New Bitmap(thumbSize.Width, thumbSize.Height)
             Dim g As Graphics = Graphics.FromImage(imgThumb)
-            Dim backBrushColor As Brush = Brushes.Black
-            g.FillRectangle(backBrushColor, 0, 0, thumbSize.Width, thumbSize.Height)
+            g.FillRectangle(Brushes.Black, 0, 0, thumbSize.Width, thumbSize.Height)
 
             'first, resize the image so that it is not larger than the thumb size
             ratioIW = thumbSize.Width / bmp.Width
@@ -395,14 +394,13 @@ Public Class Form1
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'do shutdown tests
         If hasImage And fullFunction Then
-            Dim response As Integer
+            Dim response As MsgBoxResult
             response = MsgBox("Do you want to save your images?", MsgBoxStyle.YesNoCancel)
-            ' In MsgBoxResult, 2 is Cancel, which keeps the form open, and 6 is Yes; No (7) goes
-            ' straight to cleanup.
-            If response = 2 Then
+            ' Cancel keeps the form open; No goes straight to cleanup.
+            If response = MsgBoxResult.Cancel Then
                 e.Cancel = True
                 Exit Sub
-            ElseIf response = 6 Then
+            ElseIf response = MsgBoxResult.Yes Then
                 saveAll()
             End If
         End If
@@ -482,7 +480,7 @@ Public Class Form1
         Next
     End Sub
     Private Sub thumbClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        positionWin(ImageList1.Images.Keys(parseInt(sender.name.ToString)))
+        positionWin(ImageList1.Images.Keys(parseInt(sender.name)))
     End Sub
     Private Sub highlightThumb()
         For Counter = 0 To FlowLayoutPanel1.Controls.Count - 1
@@ -501,7 +499,7 @@ Public Class Form1
         Dim val As Integer
         Dim multiplier As Integer = 1
         For Counter = str.Length - 1 To 0 Step -1
-            val = Asc((str.Substring(Counter, 1))) - 48
+            val = Asc(str.Substring(Counter, 1)) - 48
             If val >= 0 And val < 10 Then
                 parseInt += val * multiplier
                 multiplier = multiplier * 10
@@ -521,7 +519,7 @@ Public Class Form1
         End If
     End Sub
     Private Sub ContextMenuStrip2_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip2.Opening
-        Dim figPos As Integer = parseInt(sender.SourceControl.name.ToString)
+        Dim figPos As Integer = parseInt(sender.SourceControl.name)
         If figPos = 0 Then
             ContextMenuStrip2.Items.Item("move_left").Enabled = False
         Else
@@ -538,8 +536,8 @@ Public Class Form1
     End Sub
     Private Sub ContextMenuStrip2_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ContextMenuStrip2.ItemClicked
         Dim figPos As Integer
-        Dim itemClicked As String = e.ClickedItem.Name.ToString
-        figPos = parseInt(sender.SourceControl.name.ToString)
+        Dim itemClicked As String = e.ClickedItem.Name
+        figPos = parseInt(sender.SourceControl.name)
         ' The menu closes before the strip is rebuilt below, which removes the control it opened
         ' on.
         sender.close()
@@ -574,7 +572,7 @@ Public Class Form1
             ElseIf itemClicked = "_delete" And .Count > 0 Then
                 If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
                 Try
-                    My.Computer.FileSystem.DeleteFile(.Keys.Item(figPos).ToString)
+                    My.Computer.FileSystem.DeleteFile(.Keys.Item(figPos))
                     File.Delete(Path.ChangeExtension(.Keys.Item(figPos), ".tmp"))
                 Catch
                 End Try
