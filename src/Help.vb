@@ -2,7 +2,7 @@ Public Class Help
     Private oldBut As String = ""
     Private numcode As String = ""
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Help_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.CheckBox1.Checked = My.Settings.ShowSplash
         Me.CheckBox2.Checked = My.Settings.EULAokay
         Me.Button1.BackColor = Me.BackColor
@@ -105,11 +105,11 @@ Public Class Help
         Me.Close()
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         System.Diagnostics.Process.Start("mailto:technicalsupport@samplelearning.example?subject=Improving Big Picture")
     End Sub
 
-    Private Sub LinkLabel2_LinkClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked, LinkLabel3.LinkClicked
+    Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked, LinkLabel3.LinkClicked
         System.Diagnostics.Process.Start("http://www.samplelearning.example/index.php")
     End Sub
 
@@ -125,7 +125,7 @@ Public Class Help
         keyDisplay()
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click
+    Private Sub PageButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click, Button4.Click, Button5.Click, Button6.Click, Button7.Click, Button8.Click
         ' oldBut is empty only until setPage marks the first button.
         If (Not oldBut = "") Then
             Dim cont() = Me.Controls.Find(oldBut, False)
@@ -186,7 +186,7 @@ Public Class Help
         numcode = Me.TextBox10.Text + Me.TextBox11.Text + Me.TextBox12.Text + Me.TextBox13.Text
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkKeybutton.Click
+    Private Sub checkKeybutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkKeybutton.Click
         My.Settings.orgName = Me.TextBox2.Text
         My.Settings.keyNum = numcode
         MsgBox("Please note that verifying the software key will take several seconds", , "Enter Software Key")
