@@ -1,6 +1,6 @@
 Imports The_Big_Picture
 
-''' <summary>Jobs 1, 2, 3, 10 and 11 of the program, each through its own forms.</summary>
+''' <summary>Start, the Help window with the licence, key and trial, Options and Move To Back, each through its own forms.</summary>
 Public Class AppTests
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports The_Big_Picture
 
-''' <summary>Jobs 4 and 5: copying in another X program, through xclip, reaches Form1.</summary>
+''' <summary>Copying a picture, files or a folder in another X program, through xclip, reaches Form1.</summary>
 Public Class ClipboardTests
 
     Friend Shared Function Picture(ByVal folder As String, ByVal name As String, ByVal colour As Color, ByVal format As Imaging.ImageFormat) As String

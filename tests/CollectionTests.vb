@@ -1,7 +1,7 @@
 Imports System.IO
 Imports The_Big_Picture
 
-''' <summary>Jobs 6, 7, 8, 9 and 12: what the user does with the copied pictures.</summary>
+''' <summary>What the user does with the copied pictures: the strip, its menu, the slide show, Save All and Close.</summary>
 Public Class CollectionTests
 
     ''' <summary>Starts the program and copies count pictures to it as a file list.</summary>

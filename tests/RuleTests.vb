@@ -2,7 +2,7 @@ Imports System.Collections.Specialized
 Imports System.IO
 Imports The_Big_Picture
 
-''' <summary>The rules that the jobs rest on: the trial and the key, counting pictures, thumbnail names, slide steps.</summary>
+''' <summary>The rules the program rests on: the trial and the key, counting pictures, thumbnail names, slide steps.</summary>
 Public Class RuleTests
 
     ''' <summary>Where Key.setDate keeps the first-run record.</summary>

@@ -157,7 +157,7 @@ Friend Module UI
         Return -1
     End Function
 
-    ''' <summary>Reaches a private member of Form1 that a job runs through.</summary>
+    ''' <summary>Reaches a private member of Form1.</summary>
     Friend Property Field(ByVal owner As Object, ByVal name As String) As Object
         Get
             Return owner.GetType.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
