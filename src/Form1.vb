@@ -42,7 +42,7 @@ Public Class Form1
 
     Declare Auto Function SetClipboardViewer Lib "user32" (ByVal HWnd As IntPtr) As IntPtr
     Declare Auto Function ChangeClipboardChain Lib "user32" (ByVal HWnd As IntPtr, ByVal HWndNext As IntPtr) As Boolean
-    Declare Auto Function SendMessage Lib "User32" _
+    Declare Auto Function SendMessage Lib "user32" _
        (ByVal HWnd As IntPtr, ByVal Msg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As Long
     Declare Auto Function SetWindowPos Lib "user32" (ByVal HWnd As IntPtr, ByVal HWndInsertAfter As IntPtr, _
        ByVal X As Integer, ByVal Y As Integer, ByVal cx As Integer, ByVal cy As Integer, ByVal Flags As Integer) As Boolean

@@ -5,7 +5,7 @@
  * posts WM_DRAWCLIPBOARD to the head. SendMessage posts a message to a window, nothing for a zero
  * handle. ChangeClipboardChain takes a window out of the chain. SetWindowPos lowers a window
  * below the others (HWND_BOTTOM, the only place Form1 asks for).
- * The build makes it as libuser32.so and User32 beside the program, the names Mono probes.
+ * The build makes it as libuser32.so beside the program, the name Mono probes for "user32".
  */
 #include <X11/Xlib.h>
 #include <X11/extensions/Xfixes.h>
